@@ -19,6 +19,7 @@ Partial Public Class Gamehelper
 
         Dim fvi As FileVersionInfo = FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
         LabelVersionNumber.Text = "A multiple quicksave backup utility for Thief1 / Thief2  (v" + fvi.FileVersion + " - by LandaNia 2023)"
+        Splash.Start()
         Dim skinManager As MaterialSkinManager = MaterialSkinManager.Instance
         skinManager.AddFormToManage(Me)
         skinManager.Theme = MaterialSkinManager.Themes.DARK
@@ -75,19 +76,19 @@ Partial Public Class Gamehelper
                 registrykey.SetValue("MySettingsSoundChoice", MySettingsSoundChoice, RegistryValueKind.String)
                 registrykey.SetValue("MySettingsUserSoundPath", MySettingsUserSoundPath, RegistryValueKind.String)
                 registrykey.SetValue("MySettingsFolderDelete", MySettingsFolderDelete, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsVolBarLevel", MySettingsVolBarLevel, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsTimedSavesPeriod", MySettingsTimedSavesPeriod, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsGammaAdjust", MySettingsGammaAdjust, RegistryValueKind.String)
+                registrykey.SetValue("MySettingsVolBarLevel", CStr(MySettingsVolBarLevel), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsTimedSavesPeriod", CStr(MySettingsTimedSavesPeriod), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsGammaAdjust", CStr(MySettingsGammaAdjust), RegistryValueKind.String)
                 registrykey.SetValue("MySettingsMaxSavesCount", MySettingsMaxSavesCount, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsTimedSaves", MySettingsTimedSaves, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsSortOrderdesc", MySettingsSortOrderdesc, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsLockFolder", MySettingsLockFolder, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsMaxSavesEnabled", MySettingsMaxSavesEnabled, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsAlternateBind", MySettingsAlternateBind, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsRestoreSound", MySettingsRestoreSound, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsThemeDark", MySettingsThemeDark, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsThemeDull", MySettingsThemeDull, RegistryValueKind.String)
-                registrykey.SetValue("MySettingsRestoreRemain", MySettingsRestoreRemain, RegistryValueKind.String)
+                registrykey.SetValue("MySettingsTimedSaves", CStr(MySettingsTimedSaves), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsSortOrderdesc", CStr(MySettingsSortOrderdesc), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsLockFolder", CStr(MySettingsLockFolder), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsMaxSavesEnabled", CStr(MySettingsMaxSavesEnabled), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsAlternateBind", CStr(MySettingsAlternateBind), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsRestoreSound", CStr(MySettingsRestoreSound), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsThemeDark", CStr(MySettingsThemeDark), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsThemeDull", CStr(MySettingsThemeDull), RegistryValueKind.String)
+                registrykey.SetValue("MySettingsRestoreRemain", CStr(MySettingsRestoreRemain), RegistryValueKind.String)
             End If
         Finally
             My.Computer.Registry.CurrentUser.Close()
@@ -343,7 +344,7 @@ Partial Public Class Gamehelper
             ' Only a folder holding .mis files gets a "saves" subfolder and an empty quick.sav
             ' when they are missing. Other folders keep QuickSave_GamePath as it was.
             If Directory.GetFiles(MySettingsGamePath, "*.mis").Length > 0 Then
-                QuickSave_GamePath = MySettingsGamePath & "\saves"
+                QuickSave_GamePath = Path.Combine(MySettingsGamePath, "saves")
                 Dim quicksave_file As String = QuickSave_GamePath & "\quick.sav"
                 Directory.CreateDirectory(QuickSave_GamePath)
                 If Not File.Exists(quicksave_file) Then File.Create(quicksave_file).Close()
@@ -379,11 +380,42 @@ Partial Public Class Gamehelper
             Exit Sub
         End Try
     End Sub
+    ''' <summary>
+    ''' The start-up image shows for the first second, then the watermark of the colour scheme.
+    ''' </summary>
+    Private Sub Splash_Tick(sender As Object, e As EventArgs) Handles Splash.Tick
+        Splash.Stop()
+        PicLOGOmaxi.Image = If(MySettingsThemeDull, My.Resources.TBDWdull, My.Resources.TBDW)
+    End Sub
+
+    Private Sub SwitchDarkMode_CheckedChanged(sender As Object, e As EventArgs) Handles SwitchDarkMode.CheckedChanged
+        If TABBER.SelectedTab IsNot Settingspage Then
+            Exit Sub
+        End If
+        Setreg("MySettingsThemeDark", SwitchDarkMode.Checked.ToString())
+        SkinManager.Theme = If(MySettingsThemeDark, MaterialSkinManager.Themes.DARK, MaterialSkinManager.Themes.LIGHT)
+    End Sub
+
+    Private Sub SwitchDullMode_CheckedChanged(sender As Object, e As EventArgs) Handles SwitchDullMode.CheckedChanged
+        If TABBER.SelectedTab IsNot Settingspage Then
+            Exit Sub
+        End If
+        Setreg("MySettingsThemeDull", SwitchDullMode.Checked.ToString())
+        SkinManager.ColorScheme = New ColorScheme(Primary.Teal700, If(MySettingsThemeDull, Primary.Grey800, Primary.Teal700), Primary.Teal700, Accent.Teal700, TextShade.WHITE)
+    End Sub
+
+    Private Sub SwitchRemain_CheckedChanged(sender As Object, e As EventArgs) Handles SwitchRemain.CheckedChanged
+        If TABBER.SelectedTab IsNot Restorerpage Then
+            Exit Sub
+        End If
+        Setreg("MySettingsRestoreRemain", SwitchRemain.Checked.ToString())
+    End Sub
+
     Private Sub FolderWarn()
         LabelFolderWarning.Visible = True
     End Sub
 
-    Public Sub ButtonStartMonitoring_Click(sender As Object, e As EventArgs)
+    Public Sub ButtonStartMonitoring_Click(sender As Object, e As EventArgs) Handles ButtonStartMonitoring.Click
         If TextMissionRootLocation.Text = "" Or TextMySavePath.Text = "" Then
             FolderWarn()
             Exit Sub
@@ -421,8 +453,8 @@ Partial Public Class Gamehelper
 
         ' Both files share the same timestamp prefix, which pairs the preview, sized to ThumbsBox,
         ' with the fixed 230x132 thumbnail.
-        AppScreen.GetThumbnailImage(ThumbsBox.Width, ThumbsBox.Height, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero).Save(QuickSave_SavePath + "\" + current_time + "-quick.sav.jpg", ImageFormat.Jpeg)
-        AppScreen.GetThumbnailImage(230, 132, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero).Save(QuickSave_SavePath + "\" + current_time + "-quick.sav.thumb.jpg", ImageFormat.Jpeg)
+        AppScreen.GetThumbnailImage(ThumbsBox.Width, ThumbsBox.Height, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero).Save(Path.Combine(QuickSave_SavePath, current_time + "-quick.sav.jpg"), ImageFormat.Jpeg)
+        AppScreen.GetThumbnailImage(230, 132, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero).Save(Path.Combine(QuickSave_SavePath, current_time + "-quick.sav.thumb.jpg"), ImageFormat.Jpeg)
 
     End Sub
 
@@ -463,7 +495,7 @@ Partial Public Class Gamehelper
         If MySettingsSavePath = "" Then
             UserFolderLOCK.CheckState = CheckState.Unchecked
             Dim userProfileFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
-            Dim testfolder As String = Path.Combine(userProfileFolder, "Documents\Thief Buddy Saves")
+            Dim testfolder As String = Path.Combine(userProfileFolder, "Documents", "Thief Buddy Saves")
             Setreg("MySettingsSavePath", testfolder)
             Label1.Visible = True
         Else

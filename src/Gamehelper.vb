@@ -128,6 +128,30 @@ Partial Public Class Gamehelper
           As Integer
     End Function
 
+    ''' <summary>
+    ''' Shows FrmOK or FrmYesNo modally over this window, from whichever thread asks, and returns
+    ''' the answer.
+    ''' </summary>
+    Public Function ShowMessage(message As String, caption As String, buttons As MessageBoxButtons) As DialogResult
+        If InvokeRequired Then Return Invoke(New Func(Of DialogResult)(Function() ShowMessage(message, caption, buttons)))
+        If buttons = MessageBoxButtons.YesNo Then
+            Using dialog As New FrmYesNo()
+                dialog.Caption.Text = caption
+                dialog.Message.Text = message
+                Return dialog.ShowDialog(Me)
+            End Using
+        End If
+        Using dialog As New FrmOK()
+            dialog.Caption.Text = caption
+            dialog.Message.Text = message
+            Return dialog.ShowDialog(Me)
+        End Using
+    End Function
+
+    Private Sub SetListviewIconSpacing(listView As ListView, cx As Short, cy As Short)
+        SendMessage(listView.Handle, LVM_SETICONSPACING, 0, New Param With {.LoWord = cx, .HiWord = cy})
+    End Sub
+
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -1,0 +1,23 @@
+Public Class StartTests
+    Inherits AppTest
+
+    <Fact>
+    Public Sub FirstStartStoresDefaultsAndLaterStartsShowTheStoredSettings()
+        Start()
+        Assert.Equal({"Start", "Restorer", "Settings", "Notes"}, Form.TABBER.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text))
+        Assert.Equal("1800", Setting("MySettingsTimedSavesPeriod"))
+        Assert.Equal("50", Setting("MySettingsMaxSavesCount"))
+        Assert.Equal("True", Setting("MySettingsThemeDark"))
+        Assert.Equal("BEEP", Setting("MySettingsSoundChoice"))
+        Assert.Equal(18, Registry.CurrentUser.OpenSubKey(KeyPath).ValueCount)
+        Assert.True(Form.RadioButtonWINSOUND.Checked)
+        Dispose()
+
+        Start("MySettingsThemeDark", "False", "MySettingsTimedSaves", "True", "MySettingsTimedSavesPeriod", "60", "MySettingsSortOrderdesc", "True")
+        Assert.False(Form.SwitchDarkMode.Checked)
+        Assert.Equal(MaterialSkin.MaterialSkinManager.Themes.LIGHT, Form.SkinManager.Theme)
+        Assert.True(Form.RadioButtonTimed.Checked)
+        Assert.Equal(1, Form.ComboSavePeriod.SelectedIndex)
+        Assert.True(Form.RadioDESC.Checked)
+    End Sub
+End Class
