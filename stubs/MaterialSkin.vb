@@ -130,11 +130,12 @@ Namespace MaterialSkin
                     button.ForeColor = schemeValue.TextColor
                 ElseIf TypeOf child Is Controls.MaterialLabel AndAlso DirectCast(child, Controls.MaterialLabel).UseAccent Then
                     child.ForeColor = schemeValue.AccentColor
-                ElseIf TypeOf child Is Controls.MaterialCard OrElse TypeOf child Is TextBoxBase OrElse TypeOf child Is ComboBox OrElse TypeOf child Is Controls.MaterialSlider Then
+                ElseIf TypeOf child Is Controls.MaterialCard OrElse TypeOf child Is Controls.MaterialSlider Then
                     child.BackColor = CardColor
                     child.ForeColor = TextColor
-                ElseIf TypeOf child Is TabPage Then
+                ElseIf TypeOf child Is TabPage OrElse TypeOf child Is TextBoxBase OrElse TypeOf child Is ComboBox Then
                     child.BackColor = BackgroundColor
+                    child.ForeColor = TextColor
                 ElseIf TypeOf child Is Controls.MaterialLabel OrElse TypeOf child Is ButtonBase Then
                     child.ForeColor = TextColor
                 End If

@@ -23,6 +23,7 @@ Namespace WMPLib
 
         Friend Sub Play()
             Try
+                If Not IO.File.Exists(URL) Then Throw New IO.FileNotFoundException(URL)
                 sound = New SoundPlayer(URL)
                 sound.Load()
             Catch ex As Exception

@@ -18,6 +18,14 @@ Public MustInherit Class AppTest
 
     ''' <summary>Stores the given name and value pairs as settings, then shows the main window.</summary>
     Protected Function Start(ParamArray settings() As String) As Gamehelper
+        Open(settings)
+        Form.Show()
+        Pump(100)
+        Return Form
+    End Function
+
+    ''' <summary>Stores the settings and creates the main window without showing it.</summary>
+    Protected Sub Open(ParamArray settings() As String)
         If settings.Length > 0 Then
             Using key = Registry.CurrentUser.CreateSubKey(KeyPath)
                 For i = 0 To settings.Length - 1 Step 2
@@ -26,10 +34,7 @@ Public MustInherit Class AppTest
             End Using
         End If
         Form = Thief_Buddy.My.MyProject.Forms.Gamehelper
-        Form.Show()
-        Pump(100)
-        Return Form
-    End Function
+    End Sub
 
     Protected Shared Function Setting(name As String) As String
         Using key = Registry.CurrentUser.OpenSubKey(KeyPath)
@@ -52,23 +57,35 @@ Public MustInherit Class AppTest
     End Function
 
     ''' <summary>
-    ''' Clicks the named button of the next message dialog that opens; the list gets its caption
-    ''' and message.
+    ''' Answers the next message dialogs that open by clicking the named buttons in turn; the list
+    ''' gets the caption, the message and the background colour of each.
     ''' </summary>
-    Protected Shared Function Answer(button As String) As List(Of String)
-        Dim seen As New List(Of String)
+    Protected Shared Function Answer(ParamArray buttons() As String) As List(Of Object)
+        Dim seen As New List(Of Object)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                Dim dialog As Object = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso (TypeOf f Is FrmOK OrElse TypeOf f Is FrmYesNo))
+                Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso (TypeOf f Is FrmOK OrElse TypeOf f Is FrmYesNo))
                 If dialog Is Nothing Then Exit Sub
-                timer.Dispose()
-                seen.Add(dialog.Caption.Text)
-                seen.Add(dialog.Message.Text)
-                dialog.Controls(button).PerformClick()
+                seen.AddRange({dialog.Controls("Caption").Text, dialog.Controls("Message").Text, dialog.BackColor})
+                If seen.Count = 3 * buttons.Length Then timer.Dispose()
+                DirectCast(dialog.Controls(buttons(seen.Count \ 3 - 1)), Button).PerformClick()
             End Sub
         timer.Start()
         Return seen
+    End Function
+
+    ''' <summary>Raises a control's event through its protected On... method, as a mouse would.</summary>
+    Protected Shared Sub Raise(control As Control, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>An FM folder holding a .mis file, below the test's folder.</summary>
+    Protected Function MakeFM(name As String) As String
+        Dim folder = Path.Combine(Temp, name)
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "miss1.mis"), "")
+        Return folder
     End Function
 
     ''' <summary>Selects the page, so that its controls store what they change.</summary>
@@ -77,9 +94,18 @@ Public MustInherit Class AppTest
         Pump(50)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    ''' <summary>Closes the main window; the program's timers outlive it, so they are stopped too.</summary>
+    Protected Sub CloseWindow()
+        If Form IsNot Nothing Then
+            Form.TimerTickval.Stop()
+            Form.TimerClose.Stop()
+        End If
         Thief_Buddy.My.MyProject.Forms.Gamehelper = Nothing
         Pump(50)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseWindow()
         Try
             Directory.Delete(Temp, True)
         Catch ex As IOException

@@ -12,7 +12,7 @@ n=90; while [ -e "/tmp/.X$n-lock" ]; do n=$((n + 1)); done
 Xvfb ":$n" -screen 0 1280x800x24 >/dev/null 2>&1 &
 xvfb=$!
 sleep 1
-HOME=$home DISPLAY=":$n" MONO_IOMAP=all mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow "$@" | tee "$home/out.txt"
+HOME=$home DISPLAY=":$n" MONO_IOMAP=all timeout 1200 mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow "$@" | tee "$home/out.txt"
 kill $xvfb
 totals=$(grep -oE 'Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+' "$home/out.txt" | tail -n 1)
 rm -rf "$home"
