@@ -134,16 +134,9 @@ Partial Public Class Gamehelper
     ''' </summary>
     Public Function ShowMessage(message As String, caption As String, buttons As MessageBoxButtons) As DialogResult
         If InvokeRequired Then Return Invoke(New Func(Of DialogResult)(Function() ShowMessage(message, caption, buttons)))
-        If buttons = MessageBoxButtons.YesNo Then
-            Using dialog As New FrmYesNo()
-                dialog.Caption.Text = caption
-                dialog.Message.Text = message
-                Return dialog.ShowDialog(Me)
-            End Using
-        End If
-        Using dialog As New FrmOK()
-            dialog.Caption.Text = caption
-            dialog.Message.Text = message
+        Using dialog As Form = If(buttons = MessageBoxButtons.YesNo, New FrmYesNo(), CType(New FrmOK(), Form))
+            dialog.Controls("Caption").Text = caption
+            dialog.Controls("Message").Text = message
             Return dialog.ShowDialog(Me)
         End Using
     End Function

@@ -11,8 +11,15 @@ Public Class MonitorTests
     ''' <summary>Writes quick.sav and waits for its backup's thumbnail, the last of its three files.</summary>
     Private Sub Quicksave(fm As String)
         Dim before = Backups(fm)
-        File.WriteAllText(Path.Combine(Temp, fm, "saves", "quick.sav"), Guid.NewGuid().ToString())
+        GameWrites(fm)
         WaitFor(Function() Backups(fm).Except(before).Any(Function(n) n.EndsWith(".thumb.jpg")))
+    End Sub
+
+    ''' <summary>Another process writes quick.sav, as the game does.</summary>
+    Private Sub GameWrites(fm As String)
+        Using game = Process.Start("sh", "-c ""date +%N > '" & Path.Combine(Temp, fm, "saves", "quick.sav") & "'""")
+            game.WaitForExit()
+        End Using
     End Sub
 
     <Fact>
@@ -47,7 +54,7 @@ Public Class MonitorTests
         Form.RadioButtonUSERSOUND.Checked = True
         Dim seen = Answer("OK")
         Pump(1100)
-        File.WriteAllText(Path.Combine(Temp, "Mission1", "saves", "quick.sav"), "")
+        GameWrites("Mission1")
         Assert.True(WaitFor(Function() seen.Count = 3))
         Assert.Equal("Cannot play media file.", seen(1))
     End Sub
