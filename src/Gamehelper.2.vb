@@ -431,6 +431,7 @@ Partial Public Class Gamehelper
             ButtonStartMonitoring.Text = "START / STOP QUICKSAVE BACKUP MONITOR"
             TimerTickval.Stop()
             Tickval = 0
+            fsw.EnableRaisingEvents = False
         End If
     End Sub
 

@@ -17,6 +17,7 @@ Partial Public Class Gamehelper
     Dim TimeNow As String
     Dim QuickSave_GamePath As String
     Dim QuickSave_SavePath As String
+    Dim fsw As IO.FileSystemWatcher
 
     Dim WithEvents Player As WindowsMediaPlayer
     Dim FMTitle As String

@@ -88,6 +88,13 @@ Public MustInherit Class AppTest
         Return folder
     End Function
 
+    ''' <summary>Another process writes quick.sav, as the game does.</summary>
+    Protected Sub GameWrites(fm As String)
+        Using game = Process.Start("sh", "-c ""date +%N > '" & Path.Combine(Temp, fm, "saves", "quick.sav") & "'""")
+            game.WaitForExit()
+        End Using
+    End Sub
+
     ''' <summary>Selects the page, so that its controls store what they change.</summary>
     Protected Sub Page(tab As TabPage)
         Form.TABBER.SelectedTab = tab

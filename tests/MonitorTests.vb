@@ -15,13 +15,6 @@ Public Class MonitorTests
         WaitFor(Function() Backups(fm).Except(before).Any(Function(n) n.EndsWith(".thumb.jpg")))
     End Sub
 
-    ''' <summary>Another process writes quick.sav, as the game does.</summary>
-    Private Sub GameWrites(fm As String)
-        Using game = Process.Start("sh", "-c ""date +%N > '" & Path.Combine(Temp, fm, "saves", "quick.sav") & "'""")
-            game.WaitForExit()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub EachQuicksaveIsBackedUpWithItsScreenshots()
         Start("MySettingsGamePath", MakeFM("Mission1"), "MySettingsSavePath", Path.Combine(Temp, "backups"), "MySettingsSoundChoice", "NONE")
@@ -107,9 +100,13 @@ Public Class MonitorTests
         Form.NewArgumentsReceived({fm})
         Assert.Equal(fm, Form.TextMissionRootLocation.Text)
         Assert.Equal("START / STOP QUICKSAVE BACKUP MONITOR", Form.ButtonStartMonitoring.Text)
+        Form.NewArgumentsReceived({MakeFM("Mission1"), "-startwatch"})
         Form.NewArgumentsReceived({fm, "-startwatch"})
         Assert.Equal("QUICKSAVE MONITORING IS ON.....", Form.ButtonStartMonitoring.Text)
         Assert.Equal(fm, Setting("MySettingsGamePath"))
+        GameWrites("Mission1")
+        Pump(1500)
+        Assert.Empty(Directory.GetFiles(Path.Combine(Temp, "backups"), "*", SearchOption.AllDirectories))
     End Sub
 
     <Fact>

@@ -36,6 +36,9 @@ Public Class SettingsTests
         Assert.True(File.Exists(Path.Combine(fm, "saves", "quick.sav")))
         Form.ButtonStartMonitoring.PerformClick()
         Assert.Equal("START / STOP QUICKSAVE BACKUP MONITOR", Form.ButtonStartMonitoring.Text)
+        GameWrites("Mission1")
+        Pump(1500)
+        Assert.Empty(Directory.GetFiles(Path.Combine(Temp, "backups", "Mission1")))
     End Sub
 
     <Fact>
