@@ -46,9 +46,10 @@ Partial Public Class Gamehelper
         MySettingsThemeDull = False
         MySettingsRestoreRemain = False
 
+        Dim registrykey As RegistryKey = Nothing
         Try
             If My.Computer.Registry.CurrentUser.OpenSubKey("Software\IxneZa\Thief Buddy\User Settings") IsNot Nothing Then
-                Dim registrykey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\IxneZa\Thief Buddy\User Settings", True)
+                registrykey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\IxneZa\Thief Buddy\User Settings", True)
                 MySettingsGamePath = CStr(registrykey.GetValue("MySettingsGamePath", ""))
                 MySettingsSavePath = CStr(registrykey.GetValue("MySettingsSavePath", ""))
                 MySettingsSoundChoice = CStr(registrykey.GetValue("MySettingsSoundChoice", ""))
@@ -70,7 +71,7 @@ Partial Public Class Gamehelper
             Else
                 ' On first run, every setting is stored as a string value. The CInt and CBool
                 ' calls above convert them back on later runs.
-                Dim registrykey As RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\IxneZa\Thief Buddy\User Settings", True)
+                registrykey = My.Computer.Registry.CurrentUser.CreateSubKey("Software\IxneZa\Thief Buddy\User Settings", True)
                 registrykey.SetValue("MySettingsGamePath", MySettingsGamePath, RegistryValueKind.String)
                 registrykey.SetValue("MySettingsSavePath", MySettingsSavePath, RegistryValueKind.String)
                 registrykey.SetValue("MySettingsSoundChoice", MySettingsSoundChoice, RegistryValueKind.String)
@@ -91,7 +92,7 @@ Partial Public Class Gamehelper
                 registrykey.SetValue("MySettingsRestoreRemain", CStr(MySettingsRestoreRemain), RegistryValueKind.String)
             End If
         Finally
-            My.Computer.Registry.CurrentUser.Close()
+            registrykey?.Close()
         End Try
 
         SwitchRemain.Checked = MySettingsRestoreRemain
@@ -331,8 +332,9 @@ Partial Public Class Gamehelper
         Try
             Directory.CreateDirectory(QuickSave_SavePath)
             ' When the text box already holds an absolute path, Path.Combine returns that path
-            ' unchanged. A relative entry is resolved against the parent folder of the saved path.
-            TextMySavePath.Text = Path.Combine(New FileInfo(MySettingsSavePath).Directory.FullName, TextMySavePath.Text)
+            ' unchanged. A relative entry is resolved against the parent folder of the saved path,
+            ' or against the saved path itself when it is a drive root, which has no parent.
+            TextMySavePath.Text = Path.Combine(If(New FileInfo(MySettingsSavePath).Directory?.FullName, MySettingsSavePath), TextMySavePath.Text)
         Catch messedup As Exception
             ShowMessage("Chosen folder for your saves is not available for writing individual backup folders. Please use another " + Chr(34) + "Backups root folder" + Chr(34) + ".", "Save-folder issue", MessageBoxButtons.OK)
             Exit Sub
@@ -447,6 +449,7 @@ Partial Public Class Gamehelper
 
         GrabScreen.CopyFromScreen(0, 0, 0, 0, Screen_Size.Size,
                         CopyPixelOperation.SourceCopy)
+        GrabScreen.Dispose()
 
         Dim current_time As String = TimeNow.ToString()
 
@@ -454,8 +457,13 @@ Partial Public Class Gamehelper
 
         ' Both files share the same timestamp prefix, which pairs the preview, sized to ThumbsBox,
         ' with the fixed 230x132 thumbnail.
-        AppScreen.GetThumbnailImage(ThumbsBox.Width, ThumbsBox.Height, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero).Save(Path.Combine(QuickSave_SavePath, current_time + "-quick.sav.jpg"), ImageFormat.Jpeg)
-        AppScreen.GetThumbnailImage(230, 132, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero).Save(Path.Combine(QuickSave_SavePath, current_time + "-quick.sav.thumb.jpg"), ImageFormat.Jpeg)
+        Using preview = AppScreen.GetThumbnailImage(ThumbsBox.Width, ThumbsBox.Height, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero)
+            preview.Save(Path.Combine(QuickSave_SavePath, current_time + "-quick.sav.jpg"), ImageFormat.Jpeg)
+        End Using
+        Using thumb = AppScreen.GetThumbnailImage(230, 132, New Image.GetThumbnailImageAbort(Function() False), IntPtr.Zero)
+            thumb.Save(Path.Combine(QuickSave_SavePath, current_time + "-quick.sav.thumb.jpg"), ImageFormat.Jpeg)
+        End Using
+        AppScreen.Dispose()
 
     End Sub
 

@@ -158,13 +158,11 @@ Partial Public Class Gamehelper
 
         'Set named registry key to hold setting strings
 
+        ' Open the named registry key to save multiple values
+        Dim RegKeyMult As Microsoft.Win32.RegistryKey = Nothing
         Try
-            ' Open the named registry key to save multiple values
-            Dim RegKeyMult As Microsoft.Win32.RegistryKey
-            ' OpenSubKey returns Nothing when this key does not exist. SetValue then throws into
-            ' the empty Catch, so the setting is not saved and none of the variables below are
-            ' refreshed.
-            RegKeyMult = My.Computer.Registry.CurrentUser.OpenSubKey("Software\IxneZa\Thief Buddy\User Settings", True)
+            ' CreateSubKey opens the key for writing, and makes it again when it has gone missing.
+            RegKeyMult = My.Computer.Registry.CurrentUser.CreateSubKey("Software\IxneZa\Thief Buddy\User Settings")
 
             'Then save values into registry one by one.
             'Remember Registry values stored as strings until extracted/parsed into other types
@@ -201,7 +199,7 @@ Partial Public Class Gamehelper
         Catch ex As Exception
         Finally
             ' The Finally block runs whether the write or any read threw.
-            My.Computer.Registry.CurrentUser.Close()
+            RegKeyMult?.Close()
         End Try
     End Sub
 

@@ -61,6 +61,11 @@ Public Class MonitorTests
             Gamehelper.ApplyGamma(picture, 2, 2, 2)
             Assert.Equal(181, picture.GetPixel(0, 0).R)
         End Using
+        Using dot As New Bitmap(1, 1)
+            dot.SetPixel(0, 0, Color.FromArgb(128, 128, 128))
+            Gamehelper.ApplyGamma(dot, 2, 2, 2)
+            Assert.Equal(181, dot.GetPixel(0, 0).R)
+        End Using
     End Sub
 
     Private Sub StartWith(commandLine As String)

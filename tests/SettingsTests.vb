@@ -56,9 +56,17 @@ Public Class SettingsTests
         Form.ButtonStartMonitoring.PerformClick()
         Assert.Equal("Save-folder issue", seen(0))
 
+        ' A drive root is usable: monitoring starts with no message.
+        seen = Answer("OK")
+        Form.TextMissionRootLocation.Text = MakeFM(Path.GetFileName(Temp))
+        Form.TextMySavePath.Text = "/"
+        Form.ButtonStartMonitoring.PerformClick()
+        Directory.Delete(Path.Combine("/", Path.GetFileName(Temp)))
+        Assert.Equal("QUICKSAVE MONITORING IS ON.....", Form.ButtonStartMonitoring.Text)
+        Form.ButtonStartMonitoring.PerformClick()
+
         Form.TextMissionRootLocation.Text = Path.Combine(Temp, "missing")
         Form.TextMySavePath.Text = Path.Combine(Temp, "backups")
-        seen = Answer("OK")
         Form.ButtonStartMonitoring.PerformClick()
         Assert.Equal("Bad folder path!", seen(0))
         Assert.False(Form.LabelFolderWarning.Visible)
