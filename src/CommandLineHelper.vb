@@ -62,13 +62,13 @@ Class CommandLineHelper
         ' file/foldername
 
 
-        Dim cmdLine As Integer = stringWithQuotes.IndexOf(ControlChars.Quote)
+        Dim firstQuote As Integer = stringWithQuotes.IndexOf(ControlChars.Quote)
 
-        If cmdLine = -1 Then Return stringWithQuotes
+        If firstQuote = -1 Then Return stringWithQuotes
 
         Dim str As Text.StringBuilder = New Text.StringBuilder(stringWithQuotes)
 
-        Dim i As Integer = cmdLine
+        Dim i As Integer = firstQuote
         While i < str.Length
 
             If str.Chars(i).Equals(ControlChars.Quote) Then

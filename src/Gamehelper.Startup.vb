@@ -323,7 +323,7 @@ Partial Public Class Gamehelper
     ''' last folder of the game path. For example, a game path ending in "\FMs\Mission1" gives
     ''' "&lt;save root&gt;\Mission1".
     ''' </summary>
-    Private Sub ActivateMontior()
+    Private Sub ActivateMonitor()
         Setreg("MySettingsSavePath", TextMySavePath.Text)
         Setreg("MySettingsGamePath", TextMissionRootLocation.Text)
         FMTitle = New DirectoryInfo(MySettingsGamePath).Name
@@ -428,7 +428,7 @@ Partial Public Class Gamehelper
         ' The button caption doubles as the monitoring state. This exact string must match the
         ' text set when monitoring stops, or the button will never start monitoring again.
         If ButtonStartMonitoring.Text = "START / STOP QUICKSAVE BACKUP MONITOR" Then
-            ActivateMontior()
+            ActivateMonitor()
         Else
             ButtonStartMonitoring.Text = "START / STOP QUICKSAVE BACKUP MONITOR"
             TimerTickval.Stop()
@@ -486,7 +486,7 @@ Partial Public Class Gamehelper
             End If
 
             If LCase(newarg(1)) = "-startwatch" Then
-                ActivateMontior()
+                ActivateMonitor()
             End If
 
         Catch argex As Exception
@@ -504,8 +504,8 @@ Partial Public Class Gamehelper
         If MySettingsSavePath = "" Then
             UserFolderLOCK.CheckState = CheckState.Unchecked
             Dim userProfileFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
-            Dim testfolder As String = Path.Combine(userProfileFolder, "Documents", "Thief Buddy Saves")
-            Setreg("MySettingsSavePath", testfolder)
+            Dim defaultSavePath As String = Path.Combine(userProfileFolder, "Documents", "Thief Buddy Saves")
+            Setreg("MySettingsSavePath", defaultSavePath)
             Label1.Visible = True
         Else
             Label1.Visible = False
