@@ -13,10 +13,6 @@ Partial Public Class Gamehelper
     Inherits MaterialSkin.Controls.MaterialForm
 
     Private Sub Gamehelper_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        ' This flag is always True, so every "Case RestoreTheDarkness" below is the True branch of
-        ' a Boolean Select Case.
-        Dim RestoreTheDarkness As Boolean = True
-
         Dim fvi As FileVersionInfo = FileVersionInfo.GetVersionInfo(Application.ExecutablePath)
         LabelVersionNumber.Text = "A multiple quicksave backup utility for Thief1 / Thief2  (v" + fvi.FileVersion + " - by LandaNia 2023)"
         Splash.Start()
@@ -146,7 +142,7 @@ Partial Public Class Gamehelper
         Select Case MySettingsRestoreSound
             Case False
                 CheckRestoreSound.CheckState = CheckState.Unchecked
-            Case RestoreTheDarkness
+            Case True
                 CheckRestoreSound.CheckState = CheckState.Checked
         End Select
 
@@ -195,7 +191,7 @@ Partial Public Class Gamehelper
         Select Case MySettingsAlternateBind
             Case False
                 CheckRCTRL.Checked = False
-            Case RestoreTheDarkness
+            Case True
                 CheckRCTRL.Checked = True
         End Select
 
@@ -204,7 +200,7 @@ Partial Public Class Gamehelper
                 UserFolderLOCK.Checked = False
                 TextMySavePath.Enabled = True
                 ButtonBrowseSaveDestination.Enabled = True
-            Case RestoreTheDarkness
+            Case True
                 UserFolderLOCK.Checked = True
                 TextMySavePath.Enabled = False
                 ButtonBrowseSaveDestination.Enabled = False
@@ -231,7 +227,7 @@ Partial Public Class Gamehelper
         Select Case MySettingsMaxSavesEnabled
             Case False
                 CheckBoxLimitMaxSaves.CheckState = CheckState.Unchecked
-            Case RestoreTheDarkness
+            Case True
                 CheckBoxLimitMaxSaves.CheckState = CheckState.Checked
         End Select
 
