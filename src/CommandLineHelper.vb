@@ -83,12 +83,13 @@ Class CommandLineHelper
                 End If
 
                 ' Remove single double quotes and double quotes within the string
-                str.Remove(System.Math.Max(System.Threading.Interlocked.Decrement(i), i + 1), 1)
+                str.Remove(i, 1)
+                i -= 1
 
             End If
 
-            ' The Remove call above leaves i one lower, so this moves it back to the removed spot,
-            ' where the next char now sits.
+            ' After a Remove, i was set one lower, so this moves it back to the removed spot, where
+            ' the next char now sits.
             i += 1
         End While
 
