@@ -164,6 +164,20 @@ Public Class SettingsTests
         Assert.Equal("Backups folder deletion", seen(0))
         Assert.Equal("Deleted successfully", seen(4))
         Assert.False(File.Exists(backup))
+
+        ' With monitoring on, cleaning from this page switches it off and on again, which makes
+        ' the folder anew for the next quicksave.
+        Page(Form.Homepage)
+        Form.ButtonStartMonitoring.PerformClick()
+        Page(Form.Settingspage)
+        seen = Answer("Yes", "OK", "No")
+        Form.ButtonDeleteBackups.PerformClick()
+        GameWrites("Mission1")
+        Dim folder = Path.GetDirectoryName(backup)
+        Assert.True(WaitFor(Function() Directory.Exists(folder) AndAlso Directory.GetFiles(folder).Length = 3))
+        ' The next message is the next question, so the quicksave raised none.
+        Form.ButtonDeleteBackups.PerformClick()
+        Assert.Equal("Backups folder deletion", seen(6))
     End Sub
 
     <Fact>
